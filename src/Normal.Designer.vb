@@ -25,6 +25,7 @@ Partial Class Normal
         Me.PlayerMI = New System.Windows.Forms.ToolStripMenuItem
         Me.RepeatMI = New System.Windows.Forms.ToolStripMenuItem
         Me.FullScreenMI = New System.Windows.Forms.ToolStripMenuItem
+        Me.OptionsMI = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpMI = New System.Windows.Forms.ToolStripMenuItem
         Me.AboutMI = New System.Windows.Forms.ToolStripMenuItem
         Me.Screen = New AxWMPLib.AxWindowsMediaPlayer
@@ -68,7 +69,7 @@ Partial Class Normal
         '
         'PlayerMI
         '
-        Me.PlayerMI.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RepeatMI, Me.FullScreenMI})
+        Me.PlayerMI.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RepeatMI, Me.FullScreenMI, Me.OptionsMI})
         Me.PlayerMI.Name = "PlayerMI"
         Me.PlayerMI.Size = New System.Drawing.Size(49, 20)
         Me.PlayerMI.Text = "Player"
@@ -89,6 +90,12 @@ Partial Class Normal
         Me.FullScreenMI.Name = "FullScreenMI"
         Me.FullScreenMI.Size = New System.Drawing.Size(137, 22)
         Me.FullScreenMI.Text = "Full Screen"
+        '
+        'OptionsMI
+        '
+        Me.OptionsMI.Name = "OptionsMI"
+        Me.OptionsMI.Size = New System.Drawing.Size(137, 22)
+        Me.OptionsMI.Text = "Options"
         '
         'HelpMI
         '
@@ -323,5 +330,6 @@ Partial Class Normal
     Friend WithEvents PlayerMI As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RepeatMI As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FullScreenMI As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsMI As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CheckTimer As System.Windows.Forms.Timer
 End Class

@@ -20,6 +20,9 @@ Public Class Normal
         About.Show()
     End Sub
 #End Region
+    Private Sub OptionsMI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsMI.Click
+        Options.Show()
+    End Sub
 #End Region
 #Region "Buttons"
 #Region "Player Functions"
