@@ -257,7 +257,7 @@ Public Class Normal
             Screen.stretchToFit = True
         Else
             If Not FullScreenMI.Checked Then
-                Screen.stretchToFit = True
+                Screen.stretchToFit = False
             End If
         End If
 
@@ -267,12 +267,12 @@ Public Class Normal
         ' This is applied after GetValues, so the player starts with the stored volume and balance
         ' rather than the designer values.
         Screen.settings.volume = VolumeBar.Value
-        Screen.settings.balance = BalanceBar.Value
+        Screen.settings.balance = (BalanceBar.Value - 50) * 2
 
     End Sub
 
     Private Sub BalanceBar_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BalanceBar.Scroll
-        Screen.settings.balance = BalanceBar.Value
+        Screen.settings.balance = (BalanceBar.Value - 50) * 2
     End Sub
     Private Sub GetValues()
 

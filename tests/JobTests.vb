@@ -13,7 +13,7 @@ Public Class JobTests
         Assert.Equal({30, 70}, {Window.VolumeBar.Value, Window.BalanceBar.Value})
         Assert.True(Window.RepeatMI.Checked)
         Assert.False(Window.FullScreenMI.Checked)
-        Assert.Equal({30, 70}, {Window.Screen.settings.volume, Window.Screen.settings.balance})
+        Assert.Equal({30, 40}, {Window.Screen.settings.volume, Window.Screen.settings.balance})
     End Sub
 
     <Fact>
@@ -132,7 +132,7 @@ Public Class JobTests
         Start()
         Window.BalanceBar.Value = 30
         Raise(Window.BalanceBar, "OnScroll", EventArgs.Empty)
-        Assert.Equal(30, Window.Screen.settings.balance)
+        Assert.Equal(-40, Window.Screen.settings.balance)
         Raise(Window.BalanceBar, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
         Assert.Equal("Balance: 30% Left", Window.BalanceTip.GetToolTip(Window.BalanceBar))
         Assert.Equal(30, Saved("Balance"))
