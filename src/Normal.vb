@@ -1,5 +1,4 @@
 Imports WMPLib
-Imports System.Object
 Imports Microsoft.VisualBasic
 Imports System.Windows.Forms
 Imports System
@@ -104,7 +103,7 @@ Public Class Normal
 
                 ' The scroll value is read as a percent of the duration. For example, 50 on a 120
                 ' s file gives totald = 120000 and a position of 60 seconds.
-                Dim percent As Double = Convert.ToDouble(PlayBar.Value) / 100
+                Dim percent As Double = PlayBar.Value / 100
                 Dim totald As Integer = Convert.ToInt32(Screen.currentMedia.duration * 1000) 'the total duration in miliseconds
                 Dim establishedP As Integer = CInt((totald * percent) / 1000)
                 Screen.Ctlcontrols.currentPosition = establishedP
