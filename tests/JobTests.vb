@@ -1,4 +1,4 @@
-' One test a job of ../shared/JOBS.md, through the Normal window and its controls.
+' The main window's tasks, one test each, through the Normal window and its controls.
 Public Class JobTests
     Inherits WindowTest
 

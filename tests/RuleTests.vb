@@ -1,4 +1,4 @@
-' The rules and branches that the jobs rest on.
+' The rules and branches that those tasks rest on.
 Public Class RuleTests
     Inherits WindowTest
 
